@@ -1,0 +1,813 @@
+Partial Public Class Form2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+
+	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+		TextBox3.Text = "F2"
+		' An empty TextBox2 means no key is loaded, so the different-key question is skipped and
+		' the flow goes straight to the empty-entry check at label 1.
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		' TextBox3 was set just above, so this compares the key pressed with the key the data came
+		' from. Data loaded from F5 and saved with F2 asks first.
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            ' Button2 is the default, so pressing Enter answers No and cancels the save.
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                ' Clearing TextBox3 drops the chosen key but keeps TextBox2 and the typed text, so
+                ' the user can press the original key instead.
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:
+		' Answering Yes here saves an empty string into the slot, which blanks any entry it held.
+		' Only a truly empty box reaches this prompt; a box holding only spaces is not empty here.
+		If RichTextBox1.Text = "" Then
+
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+
+		End If
+
+		' Each slot is written as one line of the file, so line breaks are removed here. A break
+		' left in would split the entry and shift every later slot down a line. Text made only of
+		' line breaks passed the empty check above, and it reaches ISZenkaku as an empty string.
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        ' ISZenkaku sees the text after line breaks are removed and spaces are widened, but before
+        ' the mark, comma and bracket conversions below. A result of 6 keeps the text in the box
+        ' for editing and 7 clears it. In both cases nothing is saved, though the line-break and
+        ' space changes already made to the box stay.
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		' These steps turn the full-width sound marks, the ideographic comma and the full-width
+		' brackets into their half-width forms. Each Replace changes every occurrence, and all
+		' other characters are kept as typed.
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+        RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		' Key F2 maps to index 2 of strLine. Only this entry changes; the others are rewritten
+		' exactly as they already stand in memory.
+		strLine(2) = RichTextBox1.Text
+		' Opening with append False truncates the file, so the loop below must write back every
+		' slot from 1 to LASTLINE, not only the one that changed. Encoding.Default is the system
+		' ANSI code page, not UTF-8.
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		' strLine(0) is never written, so the first line of the file holds slot 1.
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		' Close flushes the buffered lines, and the file is complete only after this call.
+		sw.Close()
+
+        ' The message names the key in TextBox3, which still holds the key pressed because it is
+        ' cleared only after this line.
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		' Clearing TextBox2 means the next save asks no different-key question until a key is
+		' loaded again.
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F3 and slot 3.
+	''' </summary>
+	Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+		TextBox3.Text = "F3"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(3) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F4 and slot 4.
+	''' </summary>
+	Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+		TextBox3.Text = "F4"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(4) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F5 and slot 5.
+	''' </summary>
+	Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+		TextBox3.Text = "F5"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(5) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F6 and slot 6.
+	''' </summary>
+	Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+		TextBox3.Text = "F6"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(6) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F7 and slot 7.
+	''' </summary>
+	Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+		TextBox3.Text = "F7"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(7) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F8 and slot 8.
+	''' </summary>
+	Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+		TextBox3.Text = "F8"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(8) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps as Button3_Click, for key F9 and slot 9.
+	''' </summary>
+	Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+		TextBox3.Text = "F9"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(9) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+
+	''' <summary>
+	''' Same steps for key F10 and slot 10. This slot reaches the file only when LASTLINE is at
+	''' least 10.
+	''' </summary>
+	Private Sub Button92_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+		TextBox3.Text = "F10"
+		If TextBox2.Text = "" Then
+			GoTo 1
+		End If
+		If TextBox3.Text <> TextBox2.Text Then
+            Dim d As Integer
+            d = MessageBox.Show( _
+            	"データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+            	"異なるキーに登録しますか？ ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+1:		If RichTextBox1.Text = "" Then
+			Dim d As Integer
+            d = MessageBox.Show( _
+            	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            	"データ未入力です! ", _
+            	MessageBoxButtons.YesNo, _
+            	MessageBoxIcon.Exclamation, _
+            	MessageBoxDefaultButton.Button2)
+            '何が選択されたか調べる 
+            If d = DialogResult.No Then
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
+		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
+		Dim a As String
+		Dim b As String
+		Dim c As String
+        Dim t As String
+
+        t = RichTextBox1.Text
+        Dim ansiStrLength As Integer = ISZenkaku(t)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+		a = RichTextBox1.Text
+		RichTextBox1.Text = a.Replace("゛", "ﾞ")
+
+		b = RichTextBox1.Text
+		RichTextBox1.Text = b.Replace("゜", "ﾟ")
+
+		c = RichTextBox1.Text
+		RichTextBox1.Text = c.Replace("、", "､")
+
+		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
+
+		strLine(10) = RichTextBox1.Text
+		Dim sw As New System.IO.StreamWriter( _
+		"c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+		Dim i As Integer
+		For i = 1 To LASTLINE
+		  sw.WriteLine(strLine(i))
+		Next
+
+		sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+		RichTextBox1.Text = ""
+		TextBox2.Text = ""
+		TextBox3.Text = ""
+		RichTextBox1.Focus()
+	End Sub
+End Class
