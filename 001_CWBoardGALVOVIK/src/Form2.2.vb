@@ -6,7 +6,7 @@ Partial Public Class Form2
     ''' file. Every save button on this form follows these same steps; only the key and the slot
     ''' differ.
     ''' </summary>
-    Private Sub Button101_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button101_Click(sender As System.Object, e As System.EventArgs) Handles Button101.Click
         ' TextBox3 holds the key being saved to. It is overwritten at the start of every handler,
         ' so a key left over from an earlier click never carries into this one.
         TextBox3.Text = "F11"
@@ -149,7 +149,7 @@ LINE41:
     ''' <summary>
     ''' Same steps as Button101_Click, saving under key F12 into slot 57.
     ''' </summary>
-    Private Sub Button102_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button102_Click(sender As System.Object, e As System.EventArgs) Handles Button102.Click
         TextBox3.Text = "F12"
         ' An empty TextBox2 skips the different-key question.
         If TextBox2.Text = "" Then

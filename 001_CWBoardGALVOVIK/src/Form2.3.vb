@@ -306,7 +306,7 @@ Skip:
         RichTextBox1.Focus()
     End Sub
     'Ctrl
-    Private Sub Button80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button80.Click
         TextBox3.Text = "CTRL"
         Dim 其其 As String
 
@@ -373,7 +373,7 @@ Skip:
         RichTextBox1.Focus()
     End Sub
     '変換
-    Private Sub Button82_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button82_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button82.Click
         TextBox3.Text = "変換"
         Dim 其其 As String
 
@@ -440,9 +440,13 @@ Skip:
         RichTextBox1.Focus()
     End Sub
     '無変換
-    Private Sub Button83_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' The 無変換 key cannot hold an entry, so this handler only shows the notice and writes
-        ' nothing.
+    Private Sub Button83_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click, Button23.Click, Button25.Click, Button29.Click, Button30.Click, Button31.Click, Button32.Click, Button33.Click, Button34.Click, Button35.Click, _
+        Button36.Click, Button37.Click, Button38.Click, Button40.Click, Button41.Click, Button43.Click, Button47.Click, Button49.Click, Button81.Click, Button83.Click, _
+        Button94.Click, Button50.Click, Button53.Click, Button55.Click, Button59.Click, Button60.Click, Button61.Click, Button62.Click, Button63.Click, Button64.Click, _
+        Button65.Click, Button66.Click, Button67.Click, Button68.Click, Button70.Click, Button71.Click, Button73.Click, Button77.Click, Button79.Click, Button85.Click, _
+        Button87.Click, Button95.Click
+        ' The system keys (light blue on both sides) cannot hold an entry, so this handler only
+        ' shows the notice and writes nothing.
         MsgBox("このキーはシステムが使用していますので、登録は出来ません")
         RichTextBox1.Focus()
     End Sub
@@ -514,7 +518,7 @@ Skip:
         RichTextBox1.Focus()
     End Sub
     '漢字
-    Private Sub Button88_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button88_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button88.Click
         TextBox3.Text = "漢字"
         Dim 其其 As String
 
@@ -583,7 +587,7 @@ Skip:
     ''' <summary>
     ''' Same flow as the SV handler, for key カタカナ and slot 46. This handler has no Handles clause.
     ''' </summary>
-    Private Sub Button90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button90.Click
         TextBox3.Text = "カタカナ"
         Dim 其其 As String
 

@@ -728,7 +728,7 @@ Partial Public Class Form2
 	''' Same steps for key F10 and slot 10. This slot reaches the file only when LASTLINE is at
 	''' least 10.
 	''' </summary>
-	Private Sub Button92_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub Button92_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button92.Click
 		TextBox3.Text = "F10"
 		If TextBox2.Text = "" Then
 			GoTo 1
@@ -810,4 +810,115 @@ Partial Public Class Form2
 		TextBox3.Text = ""
 		RichTextBox1.Focus()
 	End Sub
+
+    ''' <summary>
+    ''' The strLine slot of every key that takes a phrase, by the key's name on its buttons.
+    ''' </summary>
+    Private Shared ReadOnly KeySlots As New Dictionary(Of String, Integer) From {
+        {"F1", 1}, {"F2", 2}, {"F3", 3}, {"F4", 4}, {"F5", 5}, {"F6", 6}, {"F7", 7}, {"F8", 8}, {"F9", 9},
+        {"F10", 10}, {"F11", 56}, {"F12", 57}, {"SA", 11}, {"SB", 12}, {"SD", 14}, {"SF", 16}, {"SG", 17},
+        {"SH", 18}, {"SS", 29}, {"SV", 32}, {"SX", 34}, {"SY", 35}, {"SZ", 36}, {"CTRL", 39}, {"変換", 42},
+        {"BACKSP", 44}, {"漢字", 45}, {"カタカナ", 46}, {"WINDOW", 48}, {"Applica", 49}}
+
+    ''' <summary>
+    ''' Same steps as Button3_Click, for F1 (slot 1), WINDOW (48) and Applica (49).
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, Button96.Click, Button98.Click
+        TextBox3.Text = sender.Text
+        If TextBox2.Text <> "" AndAlso TextBox3.Text <> TextBox2.Text Then
+            If MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", _
+                "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+                TextBox3.Text = ""
+                RichTextBox1.Focus()
+                Exit Sub
+            End If
+        End If
+
+        If RichTextBox1.Text = "" AndAlso MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+            "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+        RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "").Replace(" ", "　")
+        Dim ansiStrLength As Integer = ISZenkaku(RichTextBox1.Text)
+        If ansiStrLength = 6 Then
+            RichTextBox1.Focus()
+            Exit Sub
+        ElseIf ansiStrLength = 7 Then
+            RichTextBox1.Text = ""
+            RichTextBox1.Focus()
+            Exit Sub
+        End If
+
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ").Replace("゜", "ﾟ").Replace("、", "､").Replace("（", "(").Replace("）", ")")
+        strLine(KeySlots(TextBox3.Text)) = RichTextBox1.Text
+        Dim sw As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+        For i As Integer = 1 To LASTLINE
+            sw.WriteLine(strLine(i))
+        Next
+        sw.Close()
+
+        MessageBox.Show(TextBox3.Text + "に保存しました")
+        RichTextBox1.Text = ""
+        TextBox2.Text = ""
+        TextBox3.Text = ""
+        RichTextBox1.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Returns 0 when every character of the text is full-width (two bytes in code page 932;
+    ''' empty text passes). Otherwise it asks whether to correct the text (Yes: 6, the text is
+    ''' kept) or to discard it (No: 7, the caller clears it) and returns that answer.
+    ''' </summary>
+    Public Function ISZenkaku(ByVal text As String) As Integer
+        If System.Text.Encoding.GetEncoding(932).GetByteCount(text) = text.Length * 2 Then Return 0
+        Return MessageBox.Show("半角文字が含まれていますので登録できません。修正する場合はYESを、破棄する場合はNOをクリックして下さい ", _
+            "半角文字があります! ", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
+    End Function
+
+    ''' <summary>
+    ''' Right side: shows the phrase stored under the key in RichTextBox2 and the key in TextBox1.
+    ''' </summary>
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click, Button12.Click, Button13.Click, _
+        Button14.Click, Button15.Click, Button16.Click, Button17.Click, Button18.Click, Button19.Click, Button93.Click, Button103.Click, Button104.Click, _
+        Button51.Click, Button52.Click, Button54.Click, Button56.Click, Button57.Click, Button58.Click, Button69.Click, Button72.Click, Button74.Click, _
+        Button75.Click, Button76.Click, Button78.Click, Button84.Click, Button86.Click, Button89.Click, Button91.Click, Button97.Click, Button99.Click
+        TextBox1.Text = sender.Text
+        RichTextBox2.Text = strLine(KeySlots(sender.Text))
+        RichTextBox1.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Reedit: the shown phrase goes to the input box and its key to TextBox2 (on EDIT), the key
+    ''' the save handlers compare with.
+    ''' </summary>
+    Private Sub Button100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button100.Click
+        RichTextBox1.Text = RichTextBox2.Text
+        TextBox2.Text = TextBox1.Text
+        RichTextBox1.Focus()
+    End Sub
+
+    '入力取り消し
+    Private Sub Button105_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button105.Click
+        RichTextBox1.Text = ""
+        TextBox2.Text = ""
+        RichTextBox1.Focus()
+    End Sub
+
+    'RETURN
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Timer1.Stop()
+        Cursor.Clip = Rectangle.Empty
+        Hide()
+        Form1.RichTextBox1.Focus()
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Cursor.Clip = New Rectangle(Location.X, Location.Y + 8, Size.Width, Size.Height)
+    End Sub
+
+    Private Sub RichTextBox2_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RichTextBox2.GotFocus
+        RichTextBox1.Focus()
+    End Sub
 End Class
