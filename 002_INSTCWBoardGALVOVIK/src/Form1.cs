@@ -78,7 +78,7 @@ namespace INST_CWBoardGALVOVIK
             objShortcut.IconLocation = @"c:\KKCW\icocw.ico";
 
             objShortcut.Save();
-            Marshal.ReleaseComObject(objShortcut);
+            if (Marshal.IsComObject(objShortcut)) Marshal.ReleaseComObject(objShortcut);
         }
 
         /// <summary>
