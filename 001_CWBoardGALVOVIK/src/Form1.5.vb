@@ -449,9 +449,9 @@ Partial Public Class Form1
     End Sub
 
     Public Sub DASHLONG()
-        DASHHensu = ((KeySpeed * extendDASH) / 50)
-        ' The dash is three units, for example 180 ms at KeySpeed 60.
-        DASHHensu = KeySpeed * 3
+        ' The dash follows the dash extension as the displays do: 135 gives three units, for
+        ' example 180 ms at KeySpeed 60.
+        DASHHensu = ((KeySpeed * extendDASH) / 45)
 
         Select Case Machine_SEL
             Case 1
@@ -515,9 +515,9 @@ Partial Public Class Form1
     End Sub
 
     Public Sub OFFone()
+        ' The element gap follows the gap extension: 100 gives one unit, for example 60 ms at
+        ' KeySpeed 60.
         OFFoneHensu = ((KeySpeed * extendOFF) / 100)
-        ' The element gap is one unit, for example 60 ms at KeySpeed 60.
-        OFFoneHensu = KeySpeed * 1
         Select Case Machine_SEL
             Case 1
                 'USBパラレルKEYER
