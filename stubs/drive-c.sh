@@ -33,6 +33,9 @@ else
     for f in $files; do cp "$build/$f" "$work/../$name\\$f"; done
     cp "$ndp" "$work/../$name\\NDP452-KB2901954-Web.exe"
     cp "$inst" "$work/"
+    # Mono's Process.Start looks for C:\KKCW\NDP452-KB2901954-Web.exe as /KKCW/... before it
+    # starts the copy the installer makes in the working folder.
+    mkdir -p /KKCW && cp "$ndp" /KKCW/
 fi
 for f in KKDATA.txt LOGFILE.rtf MEMOFILE.rtf HOWTOUSEFILE.rtf icocw.ico; do
     ln -sf "C:\\KKCW\\$f" "$work/c:\\KKCW\\$f"
