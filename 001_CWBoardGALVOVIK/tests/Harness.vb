@@ -1,0 +1,102 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs a test on its own UI thread in a fresh working folder laid out by stubs/drive-c.sh,
+''' with the program's module state as at start, and answers the message boxes it shows.
+''' </summary>
+Module Harness
+
+    Public Work As String
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Public ReadOnly Shown As New List(Of String)
+
+    Public ReadOnly Property Forms As Global.CWBoardGALVOVIK.My.MyProject.MyForms
+        Get
+            Return Global.CWBoardGALVOVIK.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public Sub OnUi(ByVal body As Action, Optional ByVal direct As Boolean = True)
+        Work = Path.Combine(Path.GetTempPath(), "cwb-" & Guid.NewGuid().ToString("N"), "work")
+        Dim bin = AppDomain.CurrentDomain.BaseDirectory
+        Dim p = Process.Start(New ProcessStartInfo("sh", $"""{Path.Combine(bin, "drive-c.sh")}"" {If(direct, "--direct ", "")}""{Work}"" ""{bin}""") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim err = p.StandardError.ReadToEnd()
+        p.WaitForExit()
+        If p.ExitCode <> 0 Then Throw New Exception("drive-c.sh: " & err)
+        Directory.SetCurrentDirectory(Work)
+        Ltr = 0 : kn = 1 : TxFlag = 0 : LogFlag = 0 : MemoFlag = 0 : SerchFlag = 0 : StartBtn = 0
+        CloseFlag = 0 : TuneFlag = 0 : stFLG = 0 : SerchStr = "" : SerchPlace = 0 : sendmozi = ""
+        Answers.Clear() : Shown.Clear()
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Dim closer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler closer.Tick, AddressOf CloseDialogs
+                                closer.Start()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                Finally
+                                    closer.Stop()
+                                    StopWorker()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        f.Dispose()
+                                    Next
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Form1 as the program makes it (its default instance), shown and loaded.</summary>
+    Public Function MainForm() As Form1
+        Dim f = Forms.Form1
+        f.Show()
+        Pump(200)
+        Return f
+    End Function
+
+    ''' <summary>A key pressed in a box: the form sees it first (KeyPreview), then the box.</summary>
+    Public Sub Press(ByVal box As Control, ByVal key As Keys)
+        Dim e As New KeyEventArgs(key)
+        Dim raise = GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
+        raise.Invoke(box.FindForm(), {e})
+        If Not e.Handled Then raise.Invoke(box, {e})
+        Pump(30)
+    End Sub
+
+    Public Sub Pump(ByVal ms As Integer, Optional ByVal until As Func(Of Boolean) = Nothing)
+        Dim sw = Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If until IsNot Nothing AndAlso until() Then Exit Sub
+            Thread.Sleep(5)
+        Loop While sw.ElapsedMilliseconds < ms
+        If until IsNot Nothing Then Throw New TimeoutException("condition not met in " & ms & " ms")
+    End Sub
+
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
+            Shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+        Next
+    End Sub
+
+    ''' <summary>Ends a running BackgroundWorker1 loop the way END does (CloseFlag).</summary>
+    Public Sub StopWorker()
+        CloseFlag = 1
+        sendmozi = "x"
+        Thread.Sleep(100)
+    End Sub
+
+    Public Function KKDATA() As String()
+        Return File.ReadAllLines("C:\KKCW\KKDATA.txt", Text.Encoding.GetEncoding(932))
+    End Function
+
+End Module
