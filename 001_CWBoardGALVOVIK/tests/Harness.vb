@@ -91,8 +91,11 @@ Module Harness
     ''' <summary>Ends a running BackgroundWorker1 loop the way END does (CloseFlag).</summary>
     Public Sub StopWorker()
         CloseFlag = 1
-        sendmozi = "x"
-        Thread.Sleep(100)
+        Dim f = Forms.m_Form1
+        If f IsNot Nothing Then Pump(10000, Function()
+                                                sendmozi = "x"
+                                                Return Not f.BackgroundWorker1.IsBusy
+                                            End Function)
     End Sub
 
     Public Function KKDATA() As String()
