@@ -10,7 +10,8 @@ Partial Public Class Form1
 
         While True
 
-            MAKEsendmozi(kn)
+            ' DoWork runs off the UI thread, so every read and write of the controls goes through Invoke.
+            Invoke(Sub() MAKEsendmozi(kn))
 
             ' An empty read leaves kn unchanged. Past the end of the text the loop keeps
             ' re-reading the same position and keys the next character as soon as one is typed
@@ -22,11 +23,11 @@ Partial Public Class Form1
             If CloseFlag = 1 Then Exit Sub '送信中に終了
 
             If CloseFlag = 0 Then
-                DSPTXLTRCODE(sendmozi)
+                Invoke(Sub() DSPTXLTRCODE(sendmozi))
             End If
 
-            Me.kawaDate(Now.ToString(" yyyy/MM/dd"))
-            Me.kawaTime(Now.ToString(" HH:mm"))
+            Invoke(Sub() Me.kawaDate(Now.ToString(" yyyy/MM/dd")))
+            Invoke(Sub() Me.kawaTime(Now.ToString(" HH:mm")))
 
             ' Branches are tried in order and only the first match is keyed, so a character listed
             ' twice always takes its earlier branch.
@@ -299,9 +300,9 @@ Partial Public Class Form1
 
             ' The position and colour advance for every character, including one that matched no
             ' branch and so was passed over without keying.
-            TXNumber(kn)
+            Invoke(Sub() TXNumber(kn))
             If TxColorFlag = 1 Then
-                AfterTXLtrClr(kn)
+                Invoke(Sub() AfterTXLtrClr(kn))
             End If
 
             kn = kn + 1
