@@ -532,9 +532,9 @@ Partial Public Class Form1
 
     Private Sub Button28_Click(sender As Object, e As EventArgs) Handles Button28.Click
 
-        ' kn becomes 0 whenever it does not exceed the length of RichTextBox3's text. With an
-        ' empty box, 0 stays 0 and 1 stays 1. With any text present, both become 0.
-        If kn <= Len(RichTextBox3.Text) Then
+        ' kn becomes 0 while the worker is keying the character at kn (after START, kn within the
+        ' text): the worker adds 1 once it is keyed. Otherwise (before START, or all sent) it is 1.
+        If StartBtn = 1 And kn <= Len(RichTextBox3.Text) Then
             kn = 0
         Else
             kn = 1
