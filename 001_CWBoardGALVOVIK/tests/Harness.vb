@@ -61,6 +61,13 @@ Module Harness
         Return f
     End Function
 
+    ''' <summary>START, then waits until the greeting START puts in the buffer is keyed.</summary>
+    Public Function Started(ByVal f As Form1) As Form1
+        f.Button3.PerformClick()
+        Pump(8000, Function() f.RichTextBox6.Text = String.Format(" {0, 5:D5}", f.RichTextBox3.Text.Length))
+        Return f
+    End Function
+
     ''' <summary>A key pressed in a box: the form sees it first (KeyPreview), then the box.</summary>
     Public Sub Press(ByVal box As Control, ByVal key As Keys)
         Dim e As New KeyEventArgs(key)
@@ -88,11 +95,12 @@ Module Harness
         Next
     End Sub
 
-    ''' <summary>Ends a running BackgroundWorker1 loop the way END does (CloseFlag).</summary>
+    ''' <summary>Ends a running BackgroundWorker1 loop the way END does (CloseFlag) and waits for it.</summary>
     Public Sub StopWorker()
         CloseFlag = 1
         Dim f = Forms.m_Form1
-        If f IsNot Nothing Then Pump(10000, Function()
+        ' Once END has closed the form, the worker ends at its next Invoke.
+        If f IsNot Nothing AndAlso Not f.IsDisposed Then Pump(10000, Function()
                                                 sendmozi = "x"
                                                 Return Not f.BackgroundWorker1.IsBusy
                                             End Function)

@@ -21,15 +21,6 @@ Public Class KeyingTests
         Return s
     End Function
 
-    ''' <summary>STARTs Form1 and waits until the greeting START puts in the buffer is keyed.</summary>
-    Private Shared Function Started() As Form1
-        Dim f = MainForm()
-        f.Button3.PerformClick()
-        Pump(5000, Function() f.RichTextBox6.Text = String.Format(" {0, 5:D5}", f.RichTextBox3.Text.Length))
-        Pump(300)
-        Return f
-    End Function
-
     Private Shared Sub Send(ByVal f As Form1, ByVal text As String)
         f.RichTextBox3.AppendText(text)
         Pump(10000, Function() f.RichTextBox6.Text = String.Format(" {0, 5:D5}", f.RichTextBox3.Text.Length))
@@ -39,7 +30,7 @@ Public Class KeyingTests
     <Fact>
     Public Sub StartKeysTheBufferThroughTheDevice()
         OnUi(Sub()
-                 Dim f = Started()
+                 Dim f = Started(MainForm())
                  Assert.Equal("Working", f.Button3.Text)
                  Assert.Equal(".... .-.", Keyed(0, 45))
                  Dim from = TUSBSSW.Record.Count
@@ -53,7 +44,7 @@ Public Class KeyingTests
     <Fact>
     Public Sub TimingsAreRatiosOfTheDotAndFollowTheSpinners()
         OnUi(Sub()
-                 Dim f = Started()
+                 Dim f = Started(MainForm())
                  f.NumericUpDown4.Value = 180
                  Dim from = TUSBSSW.Record.Count
                  Send(f, "Ｔ　Ａ")
@@ -72,7 +63,7 @@ Public Class KeyingTests
     <Fact>
     Public Sub ACharacterOfNoBranchIsPassedOverAndCounted()
         OnUi(Sub()
-                 Dim f = Started()
+                 Dim f = Started(MainForm())
                  Dim from = TUSBSSW.Record.Count
                  Send(f, "ｘＥ")
                  Assert.Equal(".", Keyed(from, 45).Trim())
