@@ -50,9 +50,10 @@ Public Class KeyingTests
                  Send(f, "Ｔ　Ａ")
                  Dim r = TUSBSSW.Record.Skip(from).ToList()
                  Dim length = Function(i As Integer) r(i + 1).Value - r(i).Value
-                 ' Ｔ's dash (4 dots at 180), the letter and word gap, Ａ's dot, gap and dash.
+                 ' Ｔ's dash (4 dots at 180), the letter and word gap (with the worker's Invoke calls
+                 ' between the characters), Ａ's dot, gap and dash.
                  Assert.InRange(length(0), 170, 200)
-                 Assert.InRange(length(1), 7 * 45 - 10, 7 * 45 + 30)
+                 Assert.InRange(length(1), 7 * 45 - 10, 7 * 45 + 90)
                  Assert.InRange(length(2), 40, 60)
                  Assert.InRange(length(3), 40, 60)
                  Assert.InRange(length(4), 170, 200)
