@@ -9,7 +9,6 @@ Imports System.Threading
 ''' </summary>
 Module Harness
 
-    Public Work As String
     Public ReadOnly Answers As New Queue(Of DialogResult)
     Public ReadOnly Shown As New List(Of String)
 
@@ -19,14 +18,14 @@ Module Harness
         End Get
     End Property
 
-    Public Sub OnUi(ByVal body As Action, Optional ByVal direct As Boolean = True)
-        Work = Path.Combine(Path.GetTempPath(), "cwb-" & Guid.NewGuid().ToString("N"), "work")
+    Public Sub OnUi(ByVal body As Action)
+        Dim work = Path.Combine(Path.GetTempPath(), "cwb-" & Guid.NewGuid().ToString("N"), "work")
         Dim bin = AppDomain.CurrentDomain.BaseDirectory
-        Dim p = Process.Start(New ProcessStartInfo("sh", $"""{Path.Combine(bin, "drive-c.sh")}"" {If(direct, "--direct ", "")}""{Work}"" ""{bin}""") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim p = Process.Start(New ProcessStartInfo("sh", $"""{Path.Combine(bin, "drive-c.sh")}"" --direct ""{work}"" ""{bin}""") With {.UseShellExecute = False, .RedirectStandardError = True})
         Dim err = p.StandardError.ReadToEnd()
         p.WaitForExit()
         If p.ExitCode <> 0 Then Throw New Exception("drive-c.sh: " & err)
-        Directory.SetCurrentDirectory(Work)
+        Directory.SetCurrentDirectory(work)
         Ltr = 0 : kn = 1 : TxFlag = 0 : LogFlag = 0 : MemoFlag = 0 : SerchFlag = 0 : StartBtn = 0
         CloseFlag = 0 : TuneFlag = 0 : stFLG = 0 : SerchStr = "" : SerchPlace = 0 : sendmozi = ""
         Answers.Clear() : Shown.Clear()
