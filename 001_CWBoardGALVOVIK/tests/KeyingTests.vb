@@ -110,18 +110,27 @@ Public Class KeyingTests
              End Sub)
     End Sub
 
-    <Theory>
-    <InlineData("Button22", "ARDUINO")>
-    <InlineData("Button24", "RS232CA")>
-    <InlineData("Button25", "RS232CB")>
-    Public Sub SerialDevicesThatAreNotConnectedAreRefused(ByVal button As String, ByVal device As String)
+    <Fact>
+    Public Sub SerialDevicesThatAreNotConnectedAreRefusedAndTheProgramGoesOn()
         OnUi(Sub()
                  Dim f = MainForm()
-                 CType(f.Controls(button), Button).PerformClick()
-                 Assert.Contains(device & "の装置が繋がっていない", Shown.Last().Replace("ARDUINOが", "ARDUINOの装置が"))
+                 f.Button22.PerformClick()
+                 f.Button24.PerformClick()
+                 f.Button25.PerformClick()
+                 Assert.Equal(3, Shown.Count)
+                 Assert.Contains("ARDUINOが繋がっていない", Shown(0))
+                 Assert.Contains("RS232CAの装置が繋がっていない", Shown(1))
+                 Assert.Contains("RS232CBの装置が繋がっていない", Shown(2))
+                 ' Each begins with the C library's reason, which Mono reads only as plain ASCII (LC_MESSAGES=C).
+                 Assert.All(Shown, Sub(m) Assert.StartsWith("No such file or directory", m))
                  Assert.Equal(1, Machine_SEL)
+                 Assert.Equal("1", strLine(58))
                  Assert.Equal("1", KKDATA()(57))
+                 Assert.Equal(" TUSB-S01SWAZ", f.RichTextBox4.Text)
              End Sub)
+        ' The failed ports' streams are finalized; the process goes on.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
 End Class
