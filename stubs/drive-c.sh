@@ -9,7 +9,7 @@
 #   drive-c.sh --direct WORKDIR [BUILD]  lays down C:\KKCW in WORKDIR directly, without the installer
 #
 # BUILD is the main program's build output (default: its Debug build). In both modes WORKDIR
-# gets libuser32.so (the keybd_event stand-in), the folder C:\TUSBSSW (the TUSB driver is
+# gets libuser32.so (the user32 stand-in), the folder C:\TUSBSSW (the TUSB driver is
 # installed) and the lower-case spellings c:\KKCW\... that the program uses, linked to the
 # C:\KKCW\... files.
 set -e

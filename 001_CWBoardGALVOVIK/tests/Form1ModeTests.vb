@@ -221,6 +221,21 @@ Public Class Form1ModeTests
     End Sub
 
     <Fact>
+    Public Sub LogAndSearchTurnCapsLockOnAndEndTurnsItOff()
+        OnUi(Sub()
+                 Dim f = Started(MainForm())
+                 f.Button9.PerformClick()
+                 Assert.True(CapsLock)
+                 f.Button13.PerformClick()
+                 Assert.True(CapsLock)
+                 f.Button4.PerformClick()
+                 Pump(300)
+                 Assert.True(f.IsDisposed)
+                 Assert.False(CapsLock)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EndBeforeStartIsRefused()
         OnUi(Sub()
                  Dim f = MainForm()
