@@ -37,7 +37,8 @@ Public Class KeyingTests
                  Send(f, "ＳＯあ５")
                  Assert.Equal("... --- --.-- .....", Keyed(from, 45).Trim())
                  Assert.Equal(" &HFF15", f.RichTextBox8.Text)
-                 Assert.Equal(Now.ToString("HH:mm"), f.RichTextBox5.Text.Trim())
+                 ' The time of the last character, which may lie in the minute before this one.
+                 Assert.Contains(f.RichTextBox5.Text.Trim(), {Now.AddMinutes(-1).ToString("HH:mm"), Now.ToString("HH:mm")})
              End Sub)
     End Sub
 
