@@ -10,6 +10,13 @@ Partial Public Class Form1
 
         While True
 
+            ' A cancel request is seen before each read, so the character being keyed is keyed in
+            ' full and the send stops before the next one.
+            If Me.BackgroundWorker1.CancellationPending Then
+                e.Cancel = True
+                Exit While
+            End If
+
             ' DoWork runs off the UI thread, so every read and write of the controls goes through Invoke.
             Invoke(Sub() MAKEsendmozi(kn))
 
@@ -291,11 +298,6 @@ Partial Public Class Form1
             ElseIf sendmozi = "＠" Then
                 morsATO()
 
-            ElseIf Me.BackgroundWorker1.CancellationPending Then
-                ' This is reached only when the character matched no branch above. A listed
-                ' character is always keyed in full before a cancel request can be seen here.
-                e.Cancel = True
-                Exit While
             End If
 
             ' The position and colour advance for every character, including one that matched no

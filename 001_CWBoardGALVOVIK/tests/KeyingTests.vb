@@ -39,6 +39,26 @@ Public Class KeyingTests
                  Assert.Equal(" &HFF15", f.RichTextBox8.Text)
                  ' The time of the last character, which may lie in the minute before this one.
                  Assert.Contains(f.RichTextBox5.Text.Trim(), {Now.AddMinutes(-1).ToString("HH:mm"), Now.ToString("HH:mm")})
+                 from = TUSBSSW.Record.Count
+                 Send(f, "＄：")
+                 Assert.Equal("...-..- ---...", Keyed(from, 45).Trim())
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACancelStopsTheSendAfterTheCharacterBeingKeyed()
+        OnUi(Sub()
+                 Dim f = Started(MainForm())
+                 f.RichTextBox3.AppendText("ＳＳＳＳＳＳＳＳＳＳ")
+                 Pump(200)
+                 f.BackgroundWorker1.CancelAsync()
+                 ' The send of ten Ｓ takes about four seconds: it has stopped within one.
+                 Pump(1000)
+                 Dim keyed = TUSBSSW.Record.Count
+                 Pump(1000)
+                 Assert.Equal(keyed, TUSBSSW.Record.Count)
+                 Assert.Equal(0, TUSBSSW.Record.Last().Key)
+                 Assert.NotEqual(String.Format(" {0, 5:D5}", f.RichTextBox3.Text.Length), f.RichTextBox6.Text)
              End Sub)
     End Sub
 
