@@ -729,7 +729,7 @@ Gout19:
             ' letter is gone.
             chru = RichTextBoxEX4.SelectionStart
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("c", "")
-            RichTextBoxEX4.SelectionStart = chru - 1
+            RichTextBoxEX4.SelectionStart = Math.Max(0, chru - 1)
             RichTextBoxEX4.Focus()
         ElseIf RichTextBoxEX4.Text.Contains("j") = True Then
             ' After "j" is removed, the caret goes to the end of the memo, not back to where it
@@ -740,12 +740,12 @@ Gout19:
         ElseIf RichTextBoxEX4.Text.Contains("h") = True Then
             chru = RichTextBoxEX4.SelectionStart
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("h", "")
-            RichTextBoxEX4.SelectionStart = chru - 1
+            RichTextBoxEX4.SelectionStart = Math.Max(0, chru - 1)
             RichTextBoxEX4.Focus()
         ElseIf RichTextBoxEX4.Text.Contains("n") = True Then
             chru = RichTextBoxEX4.SelectionStart
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("n", "")
-            RichTextBoxEX4.SelectionStart = chru - 1
+            RichTextBoxEX4.SelectionStart = Math.Max(0, chru - 1)
         End If
     End Sub
 

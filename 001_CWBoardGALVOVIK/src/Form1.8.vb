@@ -28,12 +28,14 @@ Partial Public Class Form1
 
             ' For these letters the caret is saved and then put back one place to the left, to
             ' account for the single character just typed. For example, a caret at 5 after typing
-            ' "c" becomes 4. The "i", "k" and "j" branches above leave the caret as it is.
+            ' "c" becomes 4, and a caret at 0 (the handler re-entered by the Text assignment below,
+            ' when pasted text holds two of these letters) stays 0. The "i", "k" and "j" branches
+            ' above leave the caret as it is.
             Dim cendo As Integer = RichTextBoxEX5.SelectionStart
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("c", "")
 
-            RichTextBoxEX5.SelectionStart = cendo - 1
+            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX5.Focus()
 
@@ -43,7 +45,7 @@ Partial Public Class Form1
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("h", "")
 
-            RichTextBoxEX5.SelectionStart = cendo - 1
+            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX5.Focus()
 
@@ -53,7 +55,7 @@ Partial Public Class Form1
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("n", "")
 
-            RichTextBoxEX5.SelectionStart = cendo - 1
+            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX5.Focus()
 
@@ -63,7 +65,7 @@ Partial Public Class Form1
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("l", "")
 
-            RichTextBoxEX5.SelectionStart = cendo - 1
+            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX5.Focus()
 
@@ -100,7 +102,7 @@ Partial Public Class Form1
 
             RichTextBoxEX6.Text = RichTextBoxEX6.Text.Replace("c", "")
 
-            RichTextBoxEX6.SelectionStart = cendo - 1
+            RichTextBoxEX6.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX6.Focus()
 
@@ -110,7 +112,7 @@ Partial Public Class Form1
 
             RichTextBoxEX6.Text = RichTextBoxEX6.Text.Replace("h", "")
 
-            RichTextBoxEX6.SelectionStart = cendo - 1
+            RichTextBoxEX6.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX6.Focus()
 
@@ -120,7 +122,7 @@ Partial Public Class Form1
 
             RichTextBoxEX6.Text = RichTextBoxEX6.Text.Replace("n", "")
 
-            RichTextBoxEX6.SelectionStart = cendo - 1
+            RichTextBoxEX6.SelectionStart = Math.Max(0, cendo - 1)
 
             RichTextBoxEX6.Focus()
 

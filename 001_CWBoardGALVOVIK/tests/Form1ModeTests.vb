@@ -110,9 +110,19 @@ Public Class Form1ModeTests
                  f.Button9.PerformClick()
                  Type(f.RichTextBoxEX5, "RcShTnUlVikj")
                  Assert.EndsWith("RSTUV", f.RichTextBoxEX5.Text)
+                 ' Text pasted at the end with two of the letters that put the caret back.
+                 f.RichTextBoxEX5.SelectionStart = f.RichTextBoxEX5.TextLength
+                 f.RichTextBoxEX5.SelectedText = "WcXhY"
+                 Assert.EndsWith("RSTUVWXY", f.RichTextBoxEX5.Text)
                  f.Button16.PerformClick()
                  Type(f.RichTextBoxEX4, "RcShTnUjVikl")
                  Assert.Equal("RSTUV", f.RichTextBoxEX4.Text)
+                 f.RichTextBoxEX4.SelectionStart = f.RichTextBoxEX4.TextLength
+                 f.RichTextBoxEX4.SelectedText = "WcXhY"
+                 Assert.Equal("RSTUVWXY", f.RichTextBoxEX4.Text)
+                 f.Button13.PerformClick()
+                 f.RichTextBoxEX6.SelectedText = "WcXhY"
+                 Assert.Equal("WXY", f.RichTextBoxEX6.Text)
              End Sub)
     End Sub
 
