@@ -570,8 +570,8 @@ BackupDone:
             '      最後CAPS　ＬＯＣＫがＯＮなら、それをＯＦＦにする
 
             If My.Computer.Keyboard.CapsLock = True Then                           'CAPSLOCKがONのとき
-                keybd_event(&H14, 0, &H2, 0)                                       'CAPSLOCKをOFFにする
-                keybd_event(&H14, 0, &H0, 0)
+                keybd_event(&H14, 0, &H0, 0)                                       'CAPSLOCKをOFFにする
+                keybd_event(&H14, 0, &H2, 0)
 
             End If
 

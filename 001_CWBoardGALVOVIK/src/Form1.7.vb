@@ -175,8 +175,8 @@ Gout:
         If My.Computer.Keyboard.CapsLock = False Then
             ' Virtual key 20 is Caps Lock and flag 2 marks a key release; this runs only while
             ' Caps Lock is off, so log entries are typed in capitals.
-            keybd_event(20, 0, 2, Nothing)
             keybd_event(20, 0, 0, Nothing)
+            keybd_event(20, 0, 2, Nothing)
         End If
 
 
@@ -336,8 +336,8 @@ Gout:
         Button16.BackColor = Color.LightGray
 
         If My.Computer.Keyboard.CapsLock = False Then
-            keybd_event(20, 0, 2, Nothing)
             keybd_event(20, 0, 0, Nothing)
+            keybd_event(20, 0, 2, Nothing)
         End If
 
         RichTextBoxEX6.SelectionStart = RichTextBoxEX6.TextLength
@@ -582,8 +582,8 @@ Gout19:
         RichTextBoxEX6.Text = ""
 
         If My.Computer.Keyboard.CapsLock = False Then
-            keybd_event(20, 0, 2, Nothing)
             keybd_event(20, 0, 0, Nothing)
+            keybd_event(20, 0, 2, Nothing)
         End If
 
         RichTextBoxEX4.Focus()
