@@ -468,21 +468,16 @@ Partial Public Class Form1
         ' Trailing blanks are dropped before the log is counted and saved.
         RichTextBoxEX5.Text = RichTextBoxEX5.Text.TrimEnd
 
-
-        SerialPort1.Close()
-
-
-        SerialPort2.Close()
-
-        SerialPort3.Close()
-
         Clip = Rectangle.Empty
-        ' Exiting before Start is refused, but the serial ports above have already been closed.
+        ' Exiting before Start is refused, and the serial ports stay open for the chosen device.
         If StartBtn = 0 Then
             MsgBox("スタートボタンを押してから終了して下さい。いきなり終了はできません。")
 
         Else
             CloseFlag = 1
+            SerialPort1.Close()
+            SerialPort2.Close()
+            SerialPort3.Close()
             If TUSBOK = 1 Then
                 Tusbs01sw_Out(0, 0)
                 Tusbs01sw_Device_Close(0)
