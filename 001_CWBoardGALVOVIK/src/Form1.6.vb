@@ -1522,8 +1522,9 @@ Partial Public Class Form1
 
         RichTextBox3.Show()
         ' The font is set before SaveFile, so the saved RTF carries the bold font for the whole
-        ' log.
-        RichTextBoxEX5.Font = New Font("ＭＳ 明朝", 12, FontStyle.Bold)
+        ' log. It is made once and kept for every later click.
+        Static TX5 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)
+        RichTextBoxEX5.Font = TX5
         RichTextBoxEX5.SaveFile("c:\KKCW\LOGFILE.rtf", RichTextBoxStreamType.RichText)
         ' Exactly one of TxFlag, LogFlag, SerchFlag and MemoFlag is set to 1. The GotFocus
         ' handlers route focus by checking them in order.

@@ -320,7 +320,7 @@ Gout:
         RichTextBox3.Show()
         RichTextBox3.BackColor = Color.Beige
         RichTextBoxEX5.BackColor = Color.Beige
-        Dim BG5 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
+        Static BG5 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
         RichTextBoxEX5.Font = BG5
         ' The folder c:\KKCW must exist, or SaveFile throws. The file is written after the font
         ' change, so it carries this font.
@@ -588,7 +588,7 @@ Gout19:
 
         RichTextBoxEX4.Focus()
 
-        Dim BG3 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
+        Static BG3 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
         RichTextBoxEX4.Font = BG3
         RichTextBoxEX4.ImeMode = Windows.Forms.ImeMode.Off
         RichTextBoxEX4.Focus()
