@@ -44,7 +44,7 @@ LINE18:
 LINE20:
         ' Empty text is saved only after the user confirms, because it blanks whatever the slot
         ' held before.
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             ' Yes goes on to save an empty string, which still passes through the cleanup and
             ' ISZenkaku below.
@@ -180,7 +180,7 @@ LINE18:
 
 LINE20:
         ' Blank text is saved only after confirmation, and it overwrites slot 57.
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -290,7 +290,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -400,7 +400,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -509,7 +509,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -618,7 +618,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -729,7 +729,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -840,7 +840,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35
@@ -949,7 +949,7 @@ LINE18:
         Dim msgButton2 As Integer
 
 LINE20:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             msgButton2 = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If msgButton2 = vbNo Then
                 GoTo LINE35

@@ -25,7 +25,7 @@ Partial Public Class Form2
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             ' Answering Yes stores an empty string in this key's slot, which blanks any entry
             ' saved there before.
@@ -117,7 +117,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -188,7 +188,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -257,7 +257,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -324,7 +324,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -391,7 +391,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -469,7 +469,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -536,7 +536,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then
@@ -605,7 +605,7 @@ Skip:
         End If
 
 Skip:
-        If RichTextBox1.Text = "" Then
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
             Dim district As Integer
             district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
             If district = DialogResult.No Then

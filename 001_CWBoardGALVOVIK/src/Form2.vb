@@ -35,8 +35,8 @@ Partial Public Class Form2
 
 1:
 		' Answering Yes here saves an empty string into the slot, which blanks any entry it held.
-		' Only a truly empty box reaches this prompt; a box holding only spaces is not empty here.
-		If RichTextBox1.Text = "" Then
+		' A box empty but for line breaks reaches this prompt; one holding spaces is not empty here.
+		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 
 			Dim d As Integer
             d = MessageBox.Show( _
@@ -55,8 +55,7 @@ Partial Public Class Form2
 		End If
 
 		' Each slot is written as one line of the file, so line breaks are removed here. A break
-		' left in would split the entry and shift every later slot down a line. Text made only of
-		' line breaks passed the empty check above, and it reaches ISZenkaku as an empty string.
+		' left in would split the entry and shift every later slot down a line.
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
 		Dim a As String
@@ -146,7 +145,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -232,7 +231,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -318,7 +317,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -404,7 +403,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -490,7 +489,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -576,7 +575,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -662,7 +661,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -749,7 +748,7 @@ Partial Public Class Form2
             End If
         End If
 
-1:		If RichTextBox1.Text = "" Then
+1:		If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
 			Dim d As Integer
             d = MessageBox.Show( _
             	"登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
@@ -834,7 +833,7 @@ Partial Public Class Form2
             End If
         End If
 
-        If RichTextBox1.Text = "" AndAlso MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
+        If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" AndAlso MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", _
             "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = DialogResult.No Then
             RichTextBox1.Focus()
             Exit Sub
