@@ -84,8 +84,8 @@ namespace INST_CWBoardGALVOVIK
         /// <summary>
         /// Each tick adds two blocks to the text box; after the 15th tick the timer stops, the count
         /// starts over for another INSTALL START, and the closing dialog opens, so the bar ends at
-        /// 30 blocks. The bar runs on a timer and does not
-        /// follow the copies, which have already finished by the time the first tick runs.
+        /// 30 blocks. The bar runs on a timer and does not follow the copies, which have already
+        /// finished by the time the first tick runs.
         /// </summary>
         private void Timer1_Tick(object sender, EventArgs e)
         {
