@@ -68,13 +68,13 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' A result of 6 or 7 ends the handler without saving, and 7 also clears the typed text.
+        ' A Yes or No ends the handler without saving, and No also clears the typed text.
         ' Any other value goes on to save. Full-width parentheses are still present at this point,
         ' because they are converted only after the check.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -97,23 +97,17 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
         ' These replacements run after the check, so their half-width output is never passed to
         ' ISZenkaku. Each one changes every match, and text without these characters is left as it
         ' is.
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         '（　）の置き換え
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
@@ -199,11 +193,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -221,20 +215,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -309,11 +297,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -331,20 +319,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -419,11 +401,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -441,20 +423,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -528,11 +504,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -550,20 +526,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -637,11 +607,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -660,20 +630,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -749,11 +713,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -771,20 +735,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
@@ -859,11 +817,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -881,20 +839,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -968,11 +920,11 @@ LINE30:
 
 LINE40:
         Dim result As Integer
-        ' 6 or 7 ends the handler without saving, and 7 also clears the text.
+        ' Yes or No ends the handler without saving, and No also clears the text.
         result = ISZenkaku(RichTextBox1.Text)
-        If result = 6 Then
+        If result = DialogResult.Yes Then
             GoTo LINE31
-        ElseIf result = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             GoTo LINE31
         Else
@@ -990,20 +942,14 @@ LINE35:
 LINE32:
 
 LINE41:
-        Dim strs As String
-        strs = RichTextBox1.Text
-        'strsのすべての"゛"を"ﾞ"に置き換える
-        RichTextBox1.Text = strs.Replace("゛", "ﾞ")
+        'すべての"゛"を"ﾞ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
 
-        Dim strsa As String
-        strsa = RichTextBox1.Text
-        'strsaのすべての"゜"を"ﾟ"に置き換える
-        RichTextBox1.Text = strsa.Replace("゜", "ﾟ")
+        'すべての"゜"を"ﾟ"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
 
-        Dim str As String
-        str = RichTextBox1.Text
-        'strのすべての"、"を"､"に置き換える
-        RichTextBox1.Text = str.Replace("、", "､")
+        'すべての"、"を"､"に置き換える
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")

@@ -6,15 +6,14 @@ Partial Public Class Form2
         ' The key name is set before the comparison below, so TextBox3 always holds this handler's
         ' key while TextBox2 holds the key the loaded text came from.
         TextBox3.Text = "SV"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
+            Dim msgButton As Integer
             ' Button2 is the default, so pressing Enter answers No and nothing is saved.
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 ' On No only the target key is cleared; the typed text stays in RichTextBox1 so
                 ' the user can pick another key.
                 TextBox3.Text = ""
@@ -26,11 +25,11 @@ Partial Public Class Form2
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
+            Dim msgButton As Integer
             ' Answering Yes stores an empty string in this key's slot, which blanks any entry
             ' saved there before.
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -47,29 +46,26 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        ' Only codes 6 and 7 stop the save. Any other return value goes on to the conversions and
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        ' Only Yes and No stop the save. Any other return value goes on to the conversions and
         ' the file write.
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
-            ' On code 6 the text is kept so it can be corrected in place.
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
+            ' On Yes the text is kept so it can be corrected in place.
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
-            ' On code 7 the typed text is thrown away and nothing is saved.
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
+            ' On No the typed text is thrown away and nothing is saved.
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
         ' These replacements run after ISZenkaku, so the check sees the full-width marks, comma
         ' and brackets, while the stored text has the half-width forms. For example, "（テスト）、" is
         ' stored as "(テスト)､".
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' The slot index is fixed per key. SV is 32, SX 34, SY 35, SZ 36, CTRL 39, 変換 42, BACKSP
@@ -101,14 +97,13 @@ Skip:
     ''' </summary>
     Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         TextBox3.Text = "SX"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -118,9 +113,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -132,24 +127,20 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        ' A return of 6 keeps the text for editing, and 7 clears it; either way nothing is
-        ' written.
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        ' Yes keeps the text for editing, and No clears it; either way nothing is written.
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 34 belongs to SX and must stay paired with the key name set at the top.
@@ -172,14 +163,13 @@ Skip:
     ''' </summary>
     Private Sub Button45_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button45.Click
         TextBox3.Text = "SY"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -189,9 +179,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -203,22 +193,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 35 belongs to SY.
@@ -241,14 +228,13 @@ Skip:
     ''' </summary>
     Private Sub Button46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button46.Click
         TextBox3.Text = "SZ"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -258,9 +244,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -272,22 +258,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 36 belongs to SZ.
@@ -308,14 +291,13 @@ Skip:
     'Ctrl
     Private Sub Button80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button80.Click
         TextBox3.Text = "CTRL"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -325,9 +307,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -339,22 +321,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 39 belongs to CTRL.
@@ -375,14 +354,13 @@ Skip:
     '変換
     Private Sub Button82_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button82.Click
         TextBox3.Text = "変換"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -392,9 +370,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -406,22 +384,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 42 belongs to 変換.
@@ -453,14 +428,13 @@ Skip:
     'BS
     Private Sub Button48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button48.Click
         TextBox3.Text = "BACKSP"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -470,9 +444,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -484,22 +458,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 44 belongs to BACKSP.
@@ -520,14 +491,13 @@ Skip:
     '漢字
     Private Sub Button88_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button88.Click
         TextBox3.Text = "漢字"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -537,9 +507,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -551,22 +521,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 45 belongs to 漢字.
@@ -585,18 +552,17 @@ Skip:
         RichTextBox1.Focus()
     End Sub
     ''' <summary>
-    ''' Same flow as the SV handler, for key カタカナ and slot 46. This handler has no Handles clause.
+    ''' Same flow as the SV handler, for key カタカナ and slot 46.
     ''' </summary>
     Private Sub Button90_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button90.Click
         TextBox3.Text = "カタカナ"
-        Dim 其其 As String
 
         If TextBox2.Text = "" Then GoTo Skip　　'データ無い場合は、異なるキーの警告を上げない
 
         If TextBox3.Text <> TextBox2.Text Then
-            Dim district As Integer
-            district = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("データが存在していたキーと異なるキーに保存しようとしています。それで良い場合はYESを、中止する場合はNOをクリックして下さい ", "異なるキーに登録しますか？ ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 TextBox3.Text = ""
                 RichTextBox1.Focus()
 
@@ -606,9 +572,9 @@ Skip:
 
 Skip:
         If RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "") = "" Then
-            Dim district As Integer
-            district = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
-            If district = DialogResult.No Then
+            Dim msgButton As Integer
+            msgButton = MessageBox.Show("登録するデータがまだ入力されてません。このまま登録すると、以前の登録データある場合、それは上書きされ、白紙消去となります。よろしいですか？ どれかボタンをクリックください ", "データ未入力です! ", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            If msgButton = DialogResult.No Then
                 RichTextBox1.Focus()
 
                 Exit Sub
@@ -620,22 +586,19 @@ Skip:
 
         'ここで、半角は弱いですが、許す、全角　の量、有効化
         Dim sOut As System.IO.StreamWriter
-        Dim SKK As Integer 'エラーチェックの結果を入れる　戻り値
-        SKK = Me.ISZenkaku(RichTextBox1.Text)
-        If SKK = 6 Then 'エラー６なので停止してあげる
+        Dim result As Integer 'エラーチェックの結果を入れる　戻り値
+        result = Me.ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then 'エラー６なので停止してあげる
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf SKK = 7 Then 'エラー　クリーネでおｋ
+        ElseIf result = DialogResult.No Then 'エラー　クリーネでおｋ
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゛", "ﾞ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("゜", "ﾟ")
-        其其 = RichTextBox1.Text
-        RichTextBox1.Text = 其其.Replace("、", "､")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+        RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
         RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
         ' Slot 46 belongs to カタカナ.

@@ -58,37 +58,27 @@ Partial Public Class Form2
 		' left in would split the entry and shift every later slot down a line.
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
         ' ISZenkaku sees the text after line breaks are removed and spaces are widened, but before
-        ' the mark, comma and bracket conversions below. A result of 6 keeps the text in the box
-        ' for editing and 7 clears it. In both cases nothing is saved, though the line-break and
+        ' the mark, comma and bracket conversions below. Yes keeps the text in the box for
+        ' editing and No clears it. In both cases nothing is saved, though the line-break and
         ' space changes already made to the box stay.
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
 		' These steps turn the full-width sound marks, the ideographic comma and the full-width
 		' brackets into their half-width forms. Each Replace changes every occurrence, and all
 		' other characters are kept as typed.
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
         RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -162,30 +152,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -248,30 +228,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -334,30 +304,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -420,30 +380,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -506,30 +456,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -592,30 +532,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -678,30 +608,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -765,30 +685,20 @@ Partial Public Class Form2
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "")
 		RichTextBox1.Text = RichTextBox1.Text.Replace(" ", "　")
-		Dim a As String
-		Dim b As String
-		Dim c As String
-        Dim t As String
 
-        t = RichTextBox1.Text
-        Dim ansiStrLength As Integer = ISZenkaku(t)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
         End If
 
-		a = RichTextBox1.Text
-		RichTextBox1.Text = a.Replace("゛", "ﾞ")
-
-		b = RichTextBox1.Text
-		RichTextBox1.Text = b.Replace("゜", "ﾟ")
-
-		c = RichTextBox1.Text
-		RichTextBox1.Text = c.Replace("、", "､")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゛", "ﾞ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("゜", "ﾟ")
+		RichTextBox1.Text = RichTextBox1.Text.Replace("、", "､")
 
 		RichTextBox1.Text = RichTextBox1.Text.Replace("（", "(")
 		RichTextBox1.Text = RichTextBox1.Text.Replace("）", ")")
@@ -840,11 +750,11 @@ Partial Public Class Form2
         End If
 
         RichTextBox1.Text = RichTextBox1.Text.Replace(vbCr, "").Replace(vbLf, "").Replace(" ", "　")
-        Dim ansiStrLength As Integer = ISZenkaku(RichTextBox1.Text)
-        If ansiStrLength = 6 Then
+        Dim result As Integer = ISZenkaku(RichTextBox1.Text)
+        If result = DialogResult.Yes Then
             RichTextBox1.Focus()
             Exit Sub
-        ElseIf ansiStrLength = 7 Then
+        ElseIf result = DialogResult.No Then
             RichTextBox1.Text = ""
             RichTextBox1.Focus()
             Exit Sub
@@ -867,8 +777,8 @@ Partial Public Class Form2
 
     ''' <summary>
     ''' Returns 0 when every character of the text is full-width (two bytes in code page 932;
-    ''' empty text passes). Otherwise it asks whether to correct the text (Yes: 6, the text is
-    ''' kept) or to discard it (No: 7, the caller clears it) and returns that answer.
+    ''' empty text passes). Otherwise it asks whether to correct the text (Yes, the text is kept)
+    ''' or to discard it (No, the caller clears it) and returns that answer.
     ''' </summary>
     Public Function ISZenkaku(ByVal text As String) As Integer
         If System.Text.Encoding.GetEncoding(932).GetByteCount(text) = text.Length * 2 Then Return 0
