@@ -31,41 +31,41 @@ Partial Public Class Form1
             ' "c" becomes 4, and a caret at 0 (the handler re-entered by the Text assignment below,
             ' when pasted text holds two of these letters) stays 0. The "i", "k" and "j" branches
             ' above leave the caret as it is.
-            Dim cendo As Integer = RichTextBoxEX5.SelectionStart
+            Dim caret As Integer = RichTextBoxEX5.SelectionStart
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("c", "")
 
-            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX5.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX5.Focus()
 
         ElseIf RichTextBoxEX5.Text.Contains("h") Then
 
-            Dim cendo As Integer = RichTextBoxEX5.SelectionStart
+            Dim caret As Integer = RichTextBoxEX5.SelectionStart
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("h", "")
 
-            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX5.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX5.Focus()
 
         ElseIf RichTextBoxEX5.Text.Contains("n") Then
 
-            Dim cendo As Integer = RichTextBoxEX5.SelectionStart
+            Dim caret As Integer = RichTextBoxEX5.SelectionStart
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("n", "")
 
-            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX5.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX5.Focus()
 
         ElseIf RichTextBoxEX5.Text.Contains("l") Then
 
-            Dim cendo As Integer = RichTextBoxEX5.SelectionStart
+            Dim caret As Integer = RichTextBoxEX5.SelectionStart
 
             RichTextBoxEX5.Text = RichTextBoxEX5.Text.Replace("l", "")
 
-            RichTextBoxEX5.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX5.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX5.Focus()
 
@@ -98,31 +98,31 @@ Partial Public Class Form1
 
         ElseIf RichTextBoxEX6.Text.Contains("c") Then
 
-            Dim cendo As Integer = RichTextBoxEX6.SelectionStart
+            Dim caret As Integer = RichTextBoxEX6.SelectionStart
 
             RichTextBoxEX6.Text = RichTextBoxEX6.Text.Replace("c", "")
 
-            RichTextBoxEX6.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX6.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX6.Focus()
 
         ElseIf RichTextBoxEX6.Text.Contains("h") Then
 
-            Dim cendo As Integer = RichTextBoxEX6.SelectionStart
+            Dim caret As Integer = RichTextBoxEX6.SelectionStart
 
             RichTextBoxEX6.Text = RichTextBoxEX6.Text.Replace("h", "")
 
-            RichTextBoxEX6.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX6.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX6.Focus()
 
         ElseIf RichTextBoxEX6.Text.Contains("n") Then
 
-            Dim cendo As Integer = RichTextBoxEX6.SelectionStart
+            Dim caret As Integer = RichTextBoxEX6.SelectionStart
 
             RichTextBoxEX6.Text = RichTextBoxEX6.Text.Replace("n", "")
 
-            RichTextBoxEX6.SelectionStart = Math.Max(0, cendo - 1)
+            RichTextBoxEX6.SelectionStart = Math.Max(0, caret - 1)
 
             RichTextBoxEX6.Focus()
 
@@ -255,7 +255,7 @@ Partial Public Class Form1
 
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
 
-        Dim ERRflag22 As Integer = 0
+        Dim openERRflag As Integer = 0
 
         Try
 
@@ -268,13 +268,13 @@ Partial Public Class Form1
         Catch ex As Exception
 
             ' On failure, Machine_SEL and the saved data stay as they were.
-            ERRflag22 = 1
+            openERRflag = 1
 
             MsgBox(ex.Message & "ARDUINOが繋がっていないのかも知れません。装置を繋げた後、装置選択ボタン、STARTボタンを押して下さい")
 
         End Try
 
-        If ERRflag22 <> 1 Then
+        If openERRflag <> 1 Then
 
             RichTextBox4.Text = " ARDUINO UNO"
 
@@ -292,18 +292,18 @@ Partial Public Class Form1
             strLine(59) = "0"
             strLine(60) = "0"
 
-            Dim sw03 As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
-            For i03 = 1 To LASTLINE
+            Dim sw As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+            For i = 1 To LASTLINE
 
-                sw03.WriteLine(strLine(i03))
+                sw.WriteLine(strLine(i))
 
-            Next i03
-            sw03.Close()
+            Next i
+            sw.Close()
 
         End If
 
         stFLG = 0
-        ERRflag22 = 0
+        openERRflag = 0
         RichTextBox1.Focus()
 
     End Sub
@@ -338,11 +338,11 @@ Partial Public Class Form1
                 strLine(59) = "0"
                 strLine(60) = "0"
 
-                Dim sw03 As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
-                For i03 = 1 To LASTLINE
-                    sw03.WriteLine(strLine(i03))
-                Next i03
-                sw03.Close()
+                Dim sw As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+                For i = 1 To LASTLINE
+                    sw.WriteLine(strLine(i))
+                Next i
+                sw.Close()
 
             End If
         End If
@@ -355,7 +355,7 @@ Partial Public Class Form1
 
     Private Sub Button24_Click(sender As Object, e As EventArgs) Handles Button24.Click
 
-        Dim ERRflag22 As Integer = 0
+        Dim openERRflag As Integer = 0
 
         Try
 
@@ -366,13 +366,13 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            ERRflag22 = 1
+            openERRflag = 1
 
             MsgBox(ex.Message & "RS232CAの装置が繋がっていないのかも知れません。装置を繋げた後、装置選択ボタン、STARTボタンを押して下さい")
 
         End Try
 
-        If ERRflag22 <> 1 Then
+        If openERRflag <> 1 Then
 
 
             RichTextBox4.Text = " RS232CA OUT"
@@ -389,24 +389,24 @@ Partial Public Class Form1
             strLine(59) = "0"
             strLine(60) = "0"
 
-            Dim sw03 As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
-            For i03 = 1 To LASTLINE
+            Dim sw As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+            For i = 1 To LASTLINE
 
-                sw03.WriteLine(strLine(i03))
+                sw.WriteLine(strLine(i))
 
-            Next i03
-            sw03.Close()
+            Next i
+            sw.Close()
 
         End If
         stFLG = 0
-        ERRflag22 = 0
+        openERRflag = 0
         RichTextBox1.Focus()
 
     End Sub
 
     Private Sub Button25_Click(sender As Object, e As EventArgs) Handles Button25.Click
 
-        Dim ERRflag22 As Integer = 0
+        Dim openERRflag As Integer = 0
 
         Try
 
@@ -416,13 +416,13 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            ERRflag22 = 1
+            openERRflag = 1
 
             MsgBox(ex.Message & "RS232CBの装置が繋がっていないのかも知れません。装置を繋げた後、装置選択ボタン、STARTボタンを押して下さい")
 
         End Try
 
-        If ERRflag22 <> 1 Then
+        If openERRflag <> 1 Then
 
             RichTextBox4.Text = " RS232CB OUT"
 
@@ -436,17 +436,17 @@ Partial Public Class Form1
             strLine(59) = "0"
             strLine(60) = "0"
 
-            Dim sw03 As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
-            For i03 = 1 To LASTLINE
+            Dim sw As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+            For i = 1 To LASTLINE
 
-                sw03.WriteLine(strLine(i03))
+                sw.WriteLine(strLine(i))
 
-            Next i03
-            sw03.Close()
+            Next i
+            sw.Close()
 
         End If
         stFLG = 0
-        ERRflag22 = 0
+        openERRflag = 0
         RichTextBox1.Focus()
 
 

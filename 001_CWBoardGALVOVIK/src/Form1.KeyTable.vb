@@ -747,20 +747,19 @@ Partial Public Class Form1
 
             ElseIf e.KeyCode = Keys.Menu Then
                 NumericUpDown1.UpButton()
-                ' &H5 is the value of Keys.XButton1, which the test at the top skips. If this
-                ' synthesized down and up (flag &H2) comes back through this handler, it only
-                ' reaches the focus block at the end.
-                keybd_event(&H5, 0, 0, 0)
-                keybd_event(&H5, 0, &H2, 0)
+                ' Keys.XButton1 is the key the test at the top skips. If this synthesized down
+                ' and up (flag &H2) comes back through this handler, it only reaches the focus
+                ' block at the end.
+                keybd_event(Keys.XButton1, 0, 0, 0)
+                keybd_event(Keys.XButton1, 0, &H2, 0)
             ElseIf e.KeyCode = Keys.LWin Then
 
                 RichTextBox3.Focus()
                 RichTextBox3.AppendText(strLine(48))
                 RichTextBox1.Focus()
-                ' Sends virtual key &H1B (Escape) down and then up (flag &H2), after the phrase is
-                ' appended.
-                keybd_event(&H1B, 0, 0, 0)
-                keybd_event(&H1B, 0, &H2, 0)
+                ' Sends Escape down and then up (flag &H2), after the phrase is appended.
+                keybd_event(Keys.Escape, 0, 0, 0)
+                keybd_event(Keys.Escape, 0, &H2, 0)
             ElseIf e.KeyCode = Keys.Apps Then
 
                 RichTextBox3.Focus()

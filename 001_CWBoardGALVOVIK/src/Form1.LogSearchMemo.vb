@@ -81,11 +81,10 @@ Gout:
             Exit Sub
         End If
 
-        Dim Chr22 As Integer = 0
-        Dim LineNum22(20000) As Integer
-        Dim seki As Integer = 0
-        Dim firstchr22(15000) As Integer
-        Dim firstchr(20000) As Integer
+        Dim startAt As Integer = 0
+        Dim hitLine(20000) As Integer
+        Dim hitCount As Integer = 0
+        Dim hitAt(15000) As Integer
 
         If RichTextBoxEX5.SelectedText <> "" Then
             SerchStr = RichTextBoxEX5.SelectedText     'リッチテキストボックスの選択された文字列を検索語とする
@@ -105,26 +104,26 @@ Gout:
 
         SerchStr = SerchStr.Trim
 
-        If FindLtr(SerchStr, Chr22) = -1 Then
+        If FindLtr(SerchStr, startAt) = -1 Then
             Form5.RichTextBox1.Text = "該当する項目はありません"
         Else
             Form5.RichTextBox1.LanguageOption = RichTextBoxLanguageOptions.DualFont
             ' Each pass searches from one past the previous hit, so the start only grows and the
             ' loop ends once Find returns -1. The hit is looked up twice per pass, once for the
             ' test and once for the value.
-            Do While FindLtr(SerchStr, Chr22) >= 0
-                ' Counting starts at index 1, so element 0 stays unused and firstchr22, with upper
+            Do While FindLtr(SerchStr, startAt) >= 0
+                ' Counting starts at index 1, so element 0 stays unused and hitAt, with upper
                 ' bound 15000, holds at most 15000 hits.
-                seki = seki + 1
-                firstchr22(seki) = FindLtr(SerchStr, Chr22)
-                LineNum22(seki) = RichTextBoxEX5.GetLineFromCharIndex(firstchr22(seki))
-                Chr22 = firstchr22(seki) + 1
+                hitCount = hitCount + 1
+                hitAt(hitCount) = FindLtr(SerchStr, startAt)
+                hitLine(hitCount) = RichTextBoxEX5.GetLineFromCharIndex(hitAt(hitCount))
+                startAt = hitAt(hitCount) + 1
             Loop
-            Form5.RichTextBox1.Text = "完全一致項目の総回数 ＝" & seki & "回 " & vbCrLf
-            ' LineNum22(1) is the line of the first hit and LineNum22(seki) the line of the last;
+            Form5.RichTextBox1.Text = "完全一致項目の総回数 ＝" & hitCount & "回 " & vbCrLf
+            ' hitLine(1) is the line of the first hit and hitLine(hitCount) the line of the last;
             ' with a single hit both lines are the same.
-            Form5.RichTextBox1.AppendText("初回 " & RichTextBoxEX5.Lines(LineNum22(1)) & vbCr)
-            Form5.RichTextBox1.AppendText("前回 " & RichTextBoxEX5.Lines(LineNum22(seki)) & vbCr)
+            Form5.RichTextBox1.AppendText("初回 " & RichTextBoxEX5.Lines(hitLine(1)) & vbCr)
+            Form5.RichTextBox1.AppendText("前回 " & RichTextBoxEX5.Lines(hitLine(hitCount)) & vbCr)
         End If
         RichTextBox3.SelectionLength = 0               'ドラッグ選択した時のテキスト選択色が解ける
         RichTextBoxEX5.SelectionLength = 0
@@ -139,9 +138,7 @@ Gout:
     ''' </summary>
     Public Function FindLtr(ByVal RecStr As String, ByVal KNum As Integer) As Integer
 
-        Dim locat As Integer = RichTextBoxEX5.Find(RecStr, KNum, RichTextBoxFinds.WholeWord)
-
-        Return locat
+        Return RichTextBoxEX5.Find(RecStr, KNum, RichTextBoxFinds.WholeWord)
 
     End Function
 
@@ -173,10 +170,10 @@ Gout:
         RichTextBoxEX6.Text = ""
 
         If My.Computer.Keyboard.CapsLock = False Then
-            ' Virtual key 20 is Caps Lock and flag 2 marks a key release; this runs only while
-            ' Caps Lock is off, so log entries are typed in capitals.
-            keybd_event(20, 0, 0, Nothing)
-            keybd_event(20, 0, 2, Nothing)
+            ' Flag 2 marks a key release; this runs only while Caps Lock is off, so log entries
+            ' are typed in capitals.
+            keybd_event(Keys.CapsLock, 0, 0, 0)
+            keybd_event(Keys.CapsLock, 0, 2, 0)
         End If
 
 
@@ -275,15 +272,15 @@ Gout:
             ' the system settings. The stamp is 16 characters followed by " ST ", and Trim removes
             ' nothing because the format has no outer spaces.
             RichTextBoxEX4.AppendText(Now.ToString("yyyy/MM/dd HH:mm").Trim & " ST ")
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
 
         ElseIf LogFlag = 1 Then
             RichTextBoxEX5.Focus()
             RichTextBoxEX5.ImeMode = Windows.Forms.ImeMode.Off
             RichTextBoxEX5.AppendText(Now.ToString("yyyy/MM/dd HH:mm").Trim & " ST ")
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
 
         ElseIf TxFlag = 1 Then        'スタートマクロを入れている時、スタートマクロを入れてからの第二回再生時にフォーカスを外している
             RichTextBox1.Focus()      'ので送信中でも使えるモードではフォーカスを戻しておく
@@ -296,14 +293,14 @@ Gout:
 
     Private Sub RichTextBoxEX6_KeyDown(sender As Object, e As KeyEventArgs) Handles RichTextBoxEX6.KeyDown
 
-        ' Whenever Alt or the left Windows key goes down, a press and then a release of virtual
-        ' key 5 is sent as well.
+        ' Whenever Alt or the left Windows key goes down, a press and then a release of
+        ' Keys.XButton1 is sent as well.
         If e.KeyCode = Keys.Menu Then
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
         ElseIf e.KeyCode = Keys.LWin Then
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
         End If
 
     End Sub
@@ -320,8 +317,8 @@ Gout:
         RichTextBox3.Show()
         RichTextBox3.BackColor = Color.Beige
         RichTextBoxEX5.BackColor = Color.Beige
-        Static BG5 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
-        RichTextBoxEX5.Font = BG5
+        Static boldFont As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
+        RichTextBoxEX5.Font = boldFont
         ' The folder c:\KKCW must exist, or SaveFile throws. The file is written after the font
         ' change, so it carries this font.
         RichTextBoxEX5.SaveFile("c:\KKCW\LOGFILE.rtf", RichTextBoxStreamType.RichText)
@@ -336,8 +333,8 @@ Gout:
         Button16.BackColor = Color.LightGray
 
         If My.Computer.Keyboard.CapsLock = False Then
-            keybd_event(20, 0, 0, Nothing)
-            keybd_event(20, 0, 2, Nothing)
+            keybd_event(Keys.CapsLock, 0, 0, 0)
+            keybd_event(Keys.CapsLock, 0, 2, 0)
         End If
 
         RichTextBoxEX6.SelectionStart = RichTextBoxEX6.TextLength
@@ -370,18 +367,16 @@ Gout:
     Private Sub RichTextBoxEX5_KeyDown(sender As Object, e As KeyEventArgs) Handles RichTextBoxEX5.KeyDown
 
         If e.KeyCode = Keys.Menu Then
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
         ElseIf e.KeyCode = Keys.LWin Then
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
         End If
 
     End Sub
 
     Private Sub RichTextBoxEX5_MouseUp(sender As Object, e As MouseEventArgs) Handles RichTextBoxEX5.MouseUp
-
-        Dim KK22 As Integer
 
         ' There is no Exit Sub here, so the checks below still run; with one mode flag set at a
         ' time, none of them applies.
@@ -397,19 +392,18 @@ Gout:
                 RichTextBoxEX5.Focus()
                 ' Nothing is inserted until a memo has been selected in RichTextBoxEX4 while in
                 ' log mode.
-                If Rich22str = "" Then
-                    GoTo gout22
+                If MemoPasteStr = "" Then
+                    GoTo SkipInsert
                 End If
                 ' Text.Insert rebuilds the whole text, so the caret is set again just after the
                 ' memo; caret 10 and a 4-character memo give 14.
-                Dim Y7 As Integer = RichTextBoxEX5.SelectionStart
-                RichTextBoxEX5.Text = RichTextBoxEX5.Text.Insert(Y7, Rich22str)
+                Dim caret As Integer = RichTextBoxEX5.SelectionStart
+                RichTextBoxEX5.Text = RichTextBoxEX5.Text.Insert(caret, MemoPasteStr)
                 RichTextBoxEX5.ImeMode = Windows.Forms.ImeMode.Off
-                KK22 = Rich22str.Length
-                RichTextBoxEX5.SelectionStart = Y7 + KK22
+                RichTextBoxEX5.SelectionStart = caret + MemoPasteStr.Length
                 RichTextBoxEX5.Focus()
 
-gout22:
+SkipInsert:
             End If
         End If
 
@@ -500,11 +494,10 @@ Gout19:
             Exit Sub
         End If
 
-        Dim Chr27 As Integer = 0
-        Dim LineNum27(20000) As Integer
-        Dim seki7 As Integer = 0
-        Dim firstchr27(20000) As Integer
-        Dim firstchr7(20000) As Integer
+        Dim startAt As Integer = 0
+        Dim hitLine(20000) As Integer
+        Dim hitCount As Integer = 0
+        Dim hitAt(20000) As Integer
 
         If RichTextBoxEX5.SelectedText <> "" Then
             SerchStr = RichTextBoxEX5.SelectedText
@@ -521,21 +514,21 @@ Gout19:
 
         SerchStr = SerchStr.Trim
 
-        If NFindLtr(SerchStr, Chr27) = -1 Then
+        If NFindLtr(SerchStr, startAt) = -1 Then
             Form5.RichTextBox1.Text = "該当する項目はありません"
         Else
             Form5.RichTextBox1.LanguageOption = RichTextBoxLanguageOptions.DualFont
             ' This counts the same way as Button12, but with substring hits, so overlapping hits
             ' each count: "EE" occurs twice in "EEE".
-            Do While NFindLtr(SerchStr, Chr27) >= 0
-                seki7 = seki7 + 1
-                firstchr27(seki7) = NFindLtr(SerchStr, Chr27)
-                LineNum27(seki7) = RichTextBoxEX5.GetLineFromCharIndex(firstchr27(seki7))
-                Chr27 = firstchr27(seki7) + 1
+            Do While NFindLtr(SerchStr, startAt) >= 0
+                hitCount = hitCount + 1
+                hitAt(hitCount) = NFindLtr(SerchStr, startAt)
+                hitLine(hitCount) = RichTextBoxEX5.GetLineFromCharIndex(hitAt(hitCount))
+                startAt = hitAt(hitCount) + 1
             Loop
-            Form5.RichTextBox1.Text = "部分一致項目の総回数 ＝" & seki7 & "回 " & vbCrLf
-            Form5.RichTextBox1.AppendText("初回 " & RichTextBoxEX5.Lines(LineNum27(1)) & vbCr)
-            Form5.RichTextBox1.AppendText("前回 " & RichTextBoxEX5.Lines(LineNum27(seki7)) & vbCr)
+            Form5.RichTextBox1.Text = "部分一致項目の総回数 ＝" & hitCount & "回 " & vbCrLf
+            Form5.RichTextBox1.AppendText("初回 " & RichTextBoxEX5.Lines(hitLine(1)) & vbCr)
+            Form5.RichTextBox1.AppendText("前回 " & RichTextBoxEX5.Lines(hitLine(hitCount)) & vbCr)
         End If
         RichTextBox3.SelectionLength = 0               'ドラッグ選択した時のテキスト選択色が解ける
         RichTextBoxEX5.SelectionLength = 0
@@ -551,9 +544,7 @@ Gout19:
     ''' </summary>
     Public Function NFindLtr(ByVal RecStr As String, ByVal KNum As Integer) As Integer
 
-        Dim locat As Integer = RichTextBoxEX5.Find(RecStr, KNum, RichTextBoxFinds.None)
-
-        Return locat
+        Return RichTextBoxEX5.Find(RecStr, KNum, RichTextBoxFinds.None)
     End Function
 
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
@@ -582,14 +573,14 @@ Gout19:
         RichTextBoxEX6.Text = ""
 
         If My.Computer.Keyboard.CapsLock = False Then
-            keybd_event(20, 0, 0, Nothing)
-            keybd_event(20, 0, 2, Nothing)
+            keybd_event(Keys.CapsLock, 0, 0, 0)
+            keybd_event(Keys.CapsLock, 0, 2, 0)
         End If
 
         RichTextBoxEX4.Focus()
 
-        Static BG3 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
-        RichTextBoxEX4.Font = BG3
+        Static boldFont As New Font("ＭＳ 明朝", 12, FontStyle.Bold)      '検索結果出力時のフォント設定
+        RichTextBoxEX4.Font = boldFont
         RichTextBoxEX4.ImeMode = Windows.Forms.ImeMode.Off
         RichTextBoxEX4.Focus()
     End Sub
@@ -612,11 +603,11 @@ Gout19:
 
     Private Sub RichTextBoxEX4_KeyDown(sender As Object, e As KeyEventArgs) Handles RichTextBoxEX4.KeyDown
         If e.KeyCode = Keys.Menu Then
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
         ElseIf e.KeyCode = Keys.LWin Then
-            keybd_event(5, 0, 0, Nothing)
-            keybd_event(5, 0, 2, Nothing)
+            keybd_event(Keys.XButton1, 0, 0, 0)
+            keybd_event(Keys.XButton1, 0, 2, 0)
         End If
 
     End Sub
@@ -624,7 +615,7 @@ Gout19:
     Private Sub RichTextBoxEX4_MouseUp(sender As Object, e As MouseEventArgs) Handles RichTextBoxEX4.MouseUp
         If LogFlag = 1 Then
             ' This is the text that a right click in the log inserts.
-            Rich22str = RichTextBoxEX4.SelectedText.Trim    'ログに登録するメモのテキスト切り取り
+            MemoPasteStr = RichTextBoxEX4.SelectedText.Trim    'ログに登録するメモのテキスト切り取り
         End If
 
 
@@ -715,7 +706,7 @@ Gout19:
     ''' </summary>
     Private Sub RichTextBoxEX4_TextChanged(sender As Object, e As EventArgs) Handles RichTextBoxEX4.TextChanged
 
-        Dim chru As Integer
+        Dim caret As Integer
 
         If RichTextBoxEX4.Text.Contains("i") = True Then
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("i", "")
@@ -727,9 +718,9 @@ Gout19:
             ' The caret is read before Text is replaced and is put back one place to the left. For
             ' example, typing "c" at index 5 leaves the caret at 6, and it returns to 5 once the
             ' letter is gone.
-            chru = RichTextBoxEX4.SelectionStart
+            caret = RichTextBoxEX4.SelectionStart
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("c", "")
-            RichTextBoxEX4.SelectionStart = Math.Max(0, chru - 1)
+            RichTextBoxEX4.SelectionStart = Math.Max(0, caret - 1)
             RichTextBoxEX4.Focus()
         ElseIf RichTextBoxEX4.Text.Contains("j") = True Then
             ' After "j" is removed, the caret goes to the end of the memo, not back to where it
@@ -738,14 +729,14 @@ Gout19:
             RichTextBoxEX4.SelectionStart = RichTextBoxEX4.TextLength
             RichTextBoxEX4.Focus()
         ElseIf RichTextBoxEX4.Text.Contains("h") = True Then
-            chru = RichTextBoxEX4.SelectionStart
+            caret = RichTextBoxEX4.SelectionStart
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("h", "")
-            RichTextBoxEX4.SelectionStart = Math.Max(0, chru - 1)
+            RichTextBoxEX4.SelectionStart = Math.Max(0, caret - 1)
             RichTextBoxEX4.Focus()
         ElseIf RichTextBoxEX4.Text.Contains("n") = True Then
-            chru = RichTextBoxEX4.SelectionStart
+            caret = RichTextBoxEX4.SelectionStart
             RichTextBoxEX4.Text = RichTextBoxEX4.Text.Replace("n", "")
-            RichTextBoxEX4.SelectionStart = Math.Max(0, chru - 1)
+            RichTextBoxEX4.SelectionStart = Math.Max(0, caret - 1)
         End If
     End Sub
 

@@ -823,7 +823,7 @@ Partial Public Class Form1
                     RichTextBox1.Focus()
                 ElseIf JapanDevideFlag = 0 Then
                     RichTextBox3.Focus()
-                    RichTextBox3.AppendText("､") 'STEP-1
+                    RichTextBox3.AppendText("､")
                     RichTextBox1.Focus()
                 End If
             End If
@@ -840,10 +840,10 @@ Partial Public Class Form1
                 ' becomes 1, Button2 when it becomes 0. No text is appended.
                 Ltr = 1
                 RichTextBox3.Focus()
-                RichTextBox1.Focus()  'STEP-58
+                RichTextBox1.Focus()
                 Button1.BackColor = Color.GreenYellow
                 Button2.BackColor = Color.LightGray
-                For LIC As Integer = 0 To 2000
+                For i As Integer = 0 To 2000
                 Next
             ElseIf Ltr = 1 Then  ' 0カナの時
                 Ltr = 0
@@ -896,10 +896,10 @@ Partial Public Class Form1
             If Ltr = 0 Then 'ローマ字の時
                 Ltr = 1
                 RichTextBox3.Focus()
-                RichTextBox1.Focus()  'STEP-58
+                RichTextBox1.Focus()
                 Button1.BackColor = Color.GreenYellow
                 Button2.BackColor = Color.LightGray
-                For LIC As Integer = 0 To 2000
+                For i As Integer = 0 To 2000
                 Next
             ElseIf Ltr = 1 Then   'カナの時
                 Ltr = 0
@@ -1523,8 +1523,8 @@ Partial Public Class Form1
         RichTextBox3.Show()
         ' The font is set before SaveFile, so the saved RTF carries the bold font for the whole
         ' log. It is made once and kept for every later click.
-        Static TX5 As New Font("ＭＳ 明朝", 12, FontStyle.Bold)
-        RichTextBoxEX5.Font = TX5
+        Static boldFont As New Font("ＭＳ 明朝", 12, FontStyle.Bold)
+        RichTextBoxEX5.Font = boldFont
         RichTextBoxEX5.SaveFile("c:\KKCW\LOGFILE.rtf", RichTextBoxStreamType.RichText)
         ' Exactly one of TxFlag, LogFlag, SerchFlag and MemoFlag is set to 1. The GotFocus
         ' handlers route focus by checking them in order.

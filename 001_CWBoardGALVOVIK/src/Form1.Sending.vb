@@ -392,10 +392,9 @@ Partial Public Class Form1
         'Capslock=OFF
         If My.Computer.Keyboard.CapsLock = False Then
 
-            ' 20 is VK_CAPITAL and flag 2 is key-up. These events are sent only while Caps Lock
-            ' reads as off.
-            keybd_event(20, 0, 0, 0)
-            keybd_event(20, 0, 2, 0)
+            ' Flag 2 is key-up. These events are sent only while Caps Lock reads as off.
+            keybd_event(Keys.CapsLock, 0, 0, 0)
+            keybd_event(Keys.CapsLock, 0, 2, 0)
         End If
         Form2.Show()
         Form2.Timer1.Start()

@@ -170,15 +170,15 @@ Partial Public Class Form1
 
             If SerchFlag = 1 Then
                 Button17.PerformClick()
-                keybd_event(&H5, 0, 0, 0)
-                keybd_event(&H5, 0, &H2, 0)
+                keybd_event(Keys.XButton1, 0, 0, 0)
+                keybd_event(Keys.XButton1, 0, &H2, 0)
             ElseIf TxFlag = 1 Then
 
                 RichTextBox3.Focus()
                 RichTextBox3.AppendText(strLine(10))
                 RichTextBox1.Focus()
-                keybd_event(&H5, 0, 0, 0)
-                keybd_event(&H5, 0, &H2, 0)
+                keybd_event(Keys.XButton1, 0, 0, 0)
+                keybd_event(Keys.XButton1, 0, &H2, 0)
             Else
 
                 Button15.PerformClick()
@@ -347,20 +347,14 @@ Partial Public Class Form1
         'TUSBSSW の機械があるかどうかの判定
 
 
-        Dim str1 As String
-        Dim str2 As String
-
-        str1 = "C:\TUSBSSW"
-        If My.Computer.FileSystem.DirectoryExists(str1) Then
+        If My.Computer.FileSystem.DirectoryExists("C:\TUSBSSW") Then
             TUSBFLAG1 = 1
         Else
             TUSBFLAG1 = 0
 
         End If
 
-        str2 = "C:\KKCW\TUSBSSW"
-
-        If My.Computer.FileSystem.DirectoryExists(str2) Then
+        If My.Computer.FileSystem.DirectoryExists("C:\KKCW\TUSBSSW") Then
             TUSBFLAG2 = 1
 
         Else
@@ -483,24 +477,23 @@ Partial Public Class Form1
                 Tusbs01sw_Device_Close(0)
             End If
 
-            Dim ALLLL As Integer = 0
+            Dim foundAt As Integer = 0
             Dim i As Integer = 0  '行数を調べたい文字列の初期位置を、0に(先頭の文字)
-            Dim CLLL As Integer = 0  '検出行数カウント用変数を0に設定
+            Dim stCount As Integer = 0  '検出行数カウント用変数を0に設定
 
             Dim COUNTSTR As String = "ST" '調べたい文字列
-            While FindLetter(COUNTSTR, i) >= 0
-                CLLL = CLLL + 1
-                ALLLL = FindLtr(COUNTSTR, i)
-                i = ALLLL + 1
+            While FindLtr(COUNTSTR, i) >= 0
+                stCount = stCount + 1
+                foundAt = FindLtr(COUNTSTR, i)
+                i = foundAt + 1
             End While
 
-            strLine(19) = CLLL.ToString
+            strLine(19) = stCount.ToString
 
             Dim j As Integer
 
-            ' Entries past ALLdataNum up to 300 are reset to "0"; only lines up to LASTLINE are
-            ' written.
-            For j = ALLdataNum + 1 To 300
+            ' Entries past ALLdataNum are reset to "0" up to LASTLINE, the last line written.
+            For j = ALLdataNum + 1 To LASTLINE
 
                 strLine(j) = "0"
 
@@ -531,14 +524,14 @@ Partial Public Class Form1
             End If
 
 
-            Dim bufBackupDateA As Long
-            Dim bufOriginalDateA As Long
+            Dim backupLogSize As Long
+            Dim originalLogSize As Long
 
             ' FileLen throws when no backup exists yet. That first run copies both files and skips
             ' the size comparison.
             Try  'バックアップLOGFILEのバイト数を調べる
 
-                bufBackupDateA = FileLen("C:\AUTO_BACK_UP_CWDATA\LOGFILE.rtf")
+                backupLogSize = FileLen("C:\AUTO_BACK_UP_CWDATA\LOGFILE.rtf")
 
             Catch ex As Exception
 
@@ -553,9 +546,9 @@ Partial Public Class Form1
 
 
             'オリジナルLOGFILEのバイト数を調べる
-            bufOriginalDateA = FileLen("C:\KKCW\LOGFILE.rtf")
+            originalLogSize = FileLen("C:\KKCW\LOGFILE.rtf")
             'オリジナルLOGFILEがバックアップフォルダ内のLOGFILEより大きければ上書き
-            If bufBackupDateA < bufOriginalDateA Then
+            If backupLogSize < originalLogSize Then
                 System.IO.File.Copy("C:\KKCW\LOGFILE.rtf", "C:\AUTO_BACK_UP_CWDATA\LOGFILE.rtf", True)
             End If
             System.IO.File.Copy("C:\KKCW\KKDATA.txt", "C:\AUTO_BACK_UP_CWDATA\KKDATA.txt", True)         'KKDATA のバックアップファイルをつくる
@@ -565,8 +558,8 @@ BackupDone:
             '      最後CAPS　ＬＯＣＫがＯＮなら、それをＯＦＦにする
 
             If My.Computer.Keyboard.CapsLock = True Then                           'CAPSLOCKがONのとき
-                keybd_event(&H14, 0, &H0, 0)                                       'CAPSLOCKをOFFにする
-                keybd_event(&H14, 0, &H2, 0)
+                keybd_event(Keys.CapsLock, 0, &H0, 0)                              'CAPSLOCKをOFFにする
+                keybd_event(Keys.CapsLock, 0, &H2, 0)
 
             End If
 
@@ -576,7 +569,7 @@ BackupDone:
             ' CancelAsync only raises CancellationPending for the worker. It throws if the worker
             ' was not set to support cancellation.
             BackgroundWorker1.CancelAsync()
-            Clip = New Rectangle(0, 0, 0, 0)
+            Clip = Rectangle.Empty
 
 
 
@@ -585,16 +578,6 @@ BackupDone:
         End If
 
     End Sub
-
-    Public Function FindLetter(ByVal RecStr As String, ByVal KNum As Integer) As Integer
-        Dim TmpFindLtr As Integer
-
-        ' Find returns -1 when there is no match. WholeWord skips "ST" inside longer words.
-        TmpFindLtr = RichTextBoxEX5.Find(RecStr, KNum, RichTextBoxFinds.WholeWord)
-
-
-        Return TmpFindLtr
-    End Function
 
 
 

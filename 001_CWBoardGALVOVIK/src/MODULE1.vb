@@ -52,7 +52,7 @@ Module MODULE1
 
     Public expressmozi As String  '表示直前に一文字入った文字列　１文字入力過ぎるのを防ぐ為
 
-    Public Rich22str As String
+    Public MemoPasteStr As String
     Public MEMOMSGBOX As Integer
     Public WritePlace As String
     Public clearFlag As Integer
