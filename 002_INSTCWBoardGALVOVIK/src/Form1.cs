@@ -17,18 +17,17 @@ namespace INST_CWBoardGALVOVIK
     {
         public int endTimer1;
 
-        public int JK;
+        public int progressTicks;
 
         public Form1()
         {
             endTimer1 = 0;
-            JK = 0;
+            progressTicks = 0;
             InitializeComponent();
         }
 
         private void Button1_Click(object sender, EventArgs e)
         {
-            string TargetP;
             string CurrentPath, ExecPath;
             WshShell WSScript;
             IWshShortcut objShortcut;
@@ -63,12 +62,11 @@ namespace INST_CWBoardGALVOVIK
             }
           
             LinkFile = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory) + @"\CWBoardGALVOVIK.lnk";
-            TargetP = @"C:\KKCW\CWBoardGALVOVIK.exe";
             // Creating the shortcut always overwrites any existing desktop shortcut of the same
             // name.
             WSScript = new WshShell();
             objShortcut = (IWshShortcut)WSScript.CreateShortcut(LinkFile);
-            objShortcut.TargetPath = TargetP;
+            objShortcut.TargetPath = @"C:\KKCW\CWBoardGALVOVIK.exe";
             // The working directory is the installer's own startup folder, not C:\KKCW.
             objShortcut.WorkingDirectory = Application.StartupPath;
             objShortcut.WindowStyle = 1;
@@ -90,25 +88,24 @@ namespace INST_CWBoardGALVOVIK
         private void Timer1_Tick(object sender, EventArgs e)
         {
             TextBox1.Text = TextBox1.Text + "■■";
-            // With checked arithmetic, an overflow would throw instead of wrapping around.
-            JK = checked(JK + 1);
-            if (JK == 15)
+            progressTicks++;
+            if (progressTicks == 15)
             {
                 Timer1.Stop();
-                JK = 0;
+                progressTicks = 0;
                 ENDTELL();
            }
         }
 
         public void ENDTELL()
         {
-            int result;
-            result = (int)MessageBox.Show("CWBOARDKK10に必要なすべてのファイルが正常にインストールされました。デスクトップにアイコンが作成されました。"
+            DialogResult result;
+            result = MessageBox.Show("CWBOARDKK10に必要なすべてのファイルが正常にインストールされました。デスクトップにアイコンが作成されました。"
                            + "  この後ですが、お使いのパソコンにvisual Basicがインストールされてる場合、インストール作業は此処で全て終了となります。\r\n"
                            + "もし、お使いのパソコンにVisual Basicがインストールされてない場合は、FRAMEWORK4.5.2をインターネットからインストールする必要があります。\r\n"
                            + "ここで、インターネットからFRAMEWORK4.5.2をインストールする時は、はいを、インストールする必要が無い場合は、いいえをクリックして下さい。", "この後のインストールについて", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1);
 
-            if(result == (int)DialogResult.Yes)
+            if(result == DialogResult.Yes)
             {
                 Process2.StartInfo.FileName = @"C:\KKCW" + @"\NDP452-KB2901954-Web.exe";
                 // Exited is raised only when EnableRaisingEvents is set before Start. The
@@ -117,7 +114,7 @@ namespace INST_CWBoardGALVOVIK
                 Process2.EnableRaisingEvents = true;
                 Process2.Start();
             }
-            else if (result == (int)DialogResult.No)
+            else if (result == DialogResult.No)
             {
                 MessageBox.Show("これでCWBOARD本体のインストール作業は終了しました。あとは、CWBOARDに接続する、TUSB、RS232C、ARDOINOの個々の装置について、それぞれ付属の説明書に従ってパソコンにインストールを行って下さい。\r\n"
                + "それでCWBOARDのインストール作業は全部終了となります。");
