@@ -84,10 +84,10 @@ Partial Public Class Form4
     ''' Writes KKDATA.txt as the device buttons of Form1 do.
     ''' </summary>
     Private Sub KKDATAWRITE()
-        Dim sw03 As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
-        For i03 = 1 To LASTLINE
-            sw03.WriteLine(strLine(i03))
-        Next i03
-        sw03.Close()
+        Dim sw As New System.IO.StreamWriter("c:\KKCW\KKDATA.txt", False, System.Text.Encoding.Default)
+        For i = 1 To LASTLINE
+            sw.WriteLine(strLine(i))
+        Next i
+        sw.Close()
     End Sub
 End Class
