@@ -36,7 +36,7 @@ Module Harness
         Ltr = 0 : kn = 1 : TxFlag = 0 : LogFlag = 0 : MemoFlag = 0 : SerchFlag = 0 : StartBtn = 0
         CloseFlag = 0 : TuneFlag = 0 : stFLG = 0 : SerchStr = "" : SerchPlace = 0 : sendmozi = ""
         Answers.Clear() : Shown.Clear()
-        If CapsLock Then keybd_event(&H14, 0, 0, 0) ' Caps Lock off, as a test may leave it on.
+        If CapsLock Then keybd_event(Keys.CapsLock, 0, 0, 0) ' Caps Lock off, as a test may leave it on.
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
                                 Dim closer As New System.Windows.Forms.Timer With {.Interval = 50}
